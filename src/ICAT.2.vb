@@ -1,0 +1,8 @@
+Partial Public Class ICAT
+    Inherits System.Windows.Forms.Form
+
+#Region "Controls"
+
+#End Region
+
+End Class
