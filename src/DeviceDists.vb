@@ -35,7 +35,7 @@ Public Class DeviceDists
 
     End Sub
 
-    Public Sub init(ByVal v() As Single)
+    Public Sub init(ByVal ParamArray v() As Single)
         Dim i As Short
         Try
             For i = 0 To N_DISTS

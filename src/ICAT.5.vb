@@ -161,8 +161,8 @@ Partial Public Class ICAT
         rbAnterior.Checked = False
         rbPosterior.Checked = False
 
-        dtExposureDate.Text = dateInitialValue()
-        dtExposureTime.Text = timeInitialValue()
+        dtExposureDate.Value = CDate(dateInitialValue())
+        dtExposureTime.Value = CDate(dateInitialValue() & " " & timeInitialValue())
         txtBGroundAnt.Text = ""
         txtBGroundDurationAnt.Text = ""
         txtCountAnt.Text = ""
@@ -202,8 +202,8 @@ Partial Public Class ICAT
         weights.init()
 
 
-        dtScanDate.Text = Now
-        dtScanTime.Text = Now
+        dtScanDate.Value = Now
+        dtScanTime.Value = Now
 
         ' This needs ages.init above to have filled the list; an empty list throws here.
         cboAge.Text = cboAge.Items(0)
@@ -313,8 +313,8 @@ Partial Public Class ICAT
                 rbEW_C.Checked = False
                 rbEW_A.Checked = False
 
-                dtExposureDate.Text = Now
-                dtExposureTime.Text = Now
+                dtExposureDate.Value = Now
+                dtExposureTime.Value = Now
                 txtBGroundAnt.Text = ""
                 txtBGroundDurationAnt.Text = ""
 

@@ -505,7 +505,7 @@ Partial Public Class ICAT
     End Sub
 #End Region
 
-    Private Sub txtWeight_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtWeight_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeight.TextChanged
         isPositiveNumValid(txtWeight) 'force positive numbers
     End Sub
 

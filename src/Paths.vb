@@ -16,10 +16,11 @@ Public Class Paths
     ''' </summary>
     Public Sub New()
         Try
-            ' The trailing backslash lets callers append names directly, as PatientData does with
-            ' "Clients\".
-            localPath = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\ICAT\"
-            commonPath = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\ICAT\"
+            ' The trailing separator lets callers append names directly, as PatientData does with
+            ' "Clients". The platform's separator is "\" on Windows.
+            Dim sep As String = IO.Path.DirectorySeparatorChar
+            localPath = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & sep & "ICAT" & sep
+            commonPath = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & sep & "ICAT" & sep
             localPath_Short = shortPath(localPath)
             commonPath_Short = shortPath(commonPath)
         Catch ex As Exception
@@ -35,7 +36,7 @@ Public Class Paths
     End Function
 
     Public Function PatientData() As String
-        Return localPath & "Clients\"
+        Return localPath & "Clients" & IO.Path.DirectorySeparatorChar
     End Function
 
     Public Function CommonData() As String
@@ -48,13 +49,17 @@ Public Class Paths
 
     ''' <summary>
     ''' The first call with no buffer returns the length needed; the second fills sb. A path that
-    ''' does not exist gives an empty string.
+    ''' does not exist gives an empty string. Where kernel32 is not to be had, the path comes back as given.
     ''' </summary>
     Public Function shortPath(ByVal longWinPath As String) As String
-        Dim Length As Integer = GetShortPathName(longWinPath, Nothing, 0)
-        Dim sb As New System.Text.StringBuilder(Length)
-        GetShortPathName(longWinPath, sb, Length)
-        Return sb.ToString()
+        Try
+            Dim Length As Integer = GetShortPathName(longWinPath, Nothing, 0)
+            Dim sb As New System.Text.StringBuilder(Length)
+            GetShortPathName(longWinPath, sb, Length)
+            Return sb.ToString()
+        Catch ex As DllNotFoundException
+            Return longWinPath
+        End Try
     End Function
 
 End Class

@@ -33,8 +33,7 @@ Public Class Phantoms
         End If
     End Sub
     ''' <summary>
-    ''' Every row is scanned, and the last one whose wgt_kg exceeds w wins. The result is 0.0 when w
-    ''' is not below any row.
+    ''' This stops at the first row whose wgt_kg exceeds w, and returns 0.0 if none does.
     ''' </summary>
     Public Function getMinDistance_wgt_cm(ByVal instrument As String, ByVal w As Double) As Double
         Dim min As Double = 0.0
@@ -47,6 +46,8 @@ Public Class Phantoms
                 Else
                     min = data(seqNum).captus_cm
                 End If
+
+                Exit For        'exit since we are using the structure
             End If
         Next
 

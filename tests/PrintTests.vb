@@ -1,0 +1,36 @@
+Imports System.IO
+
+Public Class PrintTests
+    ''' <summary>Needs CUPS with the cups-pdf queue (README): it prints into ~/PDF.</summary>
+    <Fact>
+    Public Sub PrintWritesTheSavedReportToThePrinter()
+        Dim form = FirstStart()
+        EnterGoodInput(form)
+        Assert.Equal("", Calculate(form))
+        Dim pdfFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim before As Integer = If(Directory.Exists(pdfFolder), Directory.GetFiles(pdfFolder, "*.pdf").Length, 0)
+
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms
+                    If open IsNot form AndAlso open.AcceptButton IsNot Nothing Then
+                        timer.Stop()
+                        CType(open.AcceptButton, Button).PerformClick()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        form.cmdPrint.PerformClick()
+        timer.Dispose()
+
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(20)
+        Do While DateTime.Now < deadline AndAlso
+            (Not Directory.Exists(pdfFolder) OrElse Directory.GetFiles(pdfFolder, "*.pdf").Length = before)
+            Threading.Thread.Sleep(200)
+        Loop
+        Assert.Equal(before + 1, Directory.GetFiles(pdfFolder, "*.pdf").Length)
+        form.Close()
+    End Sub
+End Class
