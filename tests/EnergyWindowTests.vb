@@ -1,10 +1,9 @@
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Reflection
 
 Public Class EnergyWindowTests
     Private Shared Sub Leave(ByVal box As TextBox)
-        GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New CancelEventArgs()})
+        Raise(box, "OnValidating", New CancelEventArgs())
     End Sub
 
     Private Shared Function OpenTab(ByVal form As Global.ICAT.ICAT) As Global.ICAT.ICAT
@@ -41,7 +40,7 @@ Public Class EnergyWindowTests
         With form
             .cmdEW_Edit.PerformClick()
             Dim box As TextBox = .txtEW_Max_C_Nuc_4
-            GetType(Control).GetMethod("OnEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+            Raise(box, "OnEnter", EventArgs.Empty)
             box.Text = "25"
             Leave(box)
             Assert.Equal("More than the maximum allowable: 20.", .ErrorProvider1.GetError(box))
@@ -49,7 +48,7 @@ Public Class EnergyWindowTests
             Leave(box)
             Assert.Equal("Not a valid number.", .ErrorProvider1.GetError(box))
 
-            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Escape)})
+            Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Escape))
             Assert.Equal("7.3", box.Text)
             Leave(box)
             Assert.Equal("", .ErrorProvider1.GetError(box))

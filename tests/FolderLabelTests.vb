@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Runtime.InteropServices
 
 Public Class FolderLabelTests
@@ -29,10 +28,7 @@ Public Class FolderLabelTests
             output.Close()
         End Try
 
-        Dim deadline As DateTime = DateTime.Now.AddSeconds(10)
-        Do While DateTime.Now < deadline AndAlso Not File.ReadAllText(listing).Contains("Roe_Ann_260101_1.TXT")
-            Threading.Thread.Sleep(100)
-        Loop
+        WaitUntil(Function() File.ReadAllText(listing).Contains("Roe_Ann_260101_1.TXT"), 10)
         Assert.Equal(LocalData & "Clients/", form.lblPath.Text)
         Assert.Equal("Roe_Ann_260101_1.TXT", File.ReadAllText(listing).Trim())
         form.Close()

@@ -55,8 +55,21 @@ Friend Module FormDriver
         Return text
     End Function
 
+    ''' <summary>Raises one of a control's events as the user's action would, e.g. Raise(box, "OnKeyDown", keys).</summary>
+    Friend Sub Raise(ByVal control As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
     Friend Sub Click(ByVal control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Waits until done() holds, or the seconds run out.</summary>
+    Friend Sub WaitUntil(ByVal done As Func(Of Boolean), ByVal seconds As Integer)
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do While DateTime.Now < deadline AndAlso Not done()
+            Threading.Thread.Sleep(100)
+        Loop
     End Sub
 
     ''' <summary>The model's input file, as the last calculation wrote it.</summary>

@@ -25,11 +25,7 @@ Public Class PrintTests
         form.cmdPrint.PerformClick()
         timer.Dispose()
 
-        Dim deadline As DateTime = DateTime.Now.AddSeconds(20)
-        Do While DateTime.Now < deadline AndAlso
-            (Not Directory.Exists(pdfFolder) OrElse Directory.GetFiles(pdfFolder, "*.pdf").Length = before)
-            Threading.Thread.Sleep(200)
-        Loop
+        WaitUntil(Function() Directory.Exists(pdfFolder) AndAlso Directory.GetFiles(pdfFolder, "*.pdf").Length > before, 20)
         Assert.Equal(before + 1, Directory.GetFiles(pdfFolder, "*.pdf").Length)
         form.Close()
     End Sub

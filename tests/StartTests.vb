@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class StartTests
     <Fact>
     Public Sub FormLoadsInstrumentsLabelsAndQuickReference()
@@ -22,7 +20,7 @@ Public Class StartTests
         Application.DoEvents()
         Assert.Equal("Version 1.1.7", splash.lblVersion.Text)
 
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(splash, {New KeyEventArgs(Keys.Space)})
+        Raise(splash, "OnKeyUp", New KeyEventArgs(Keys.Space))
         Assert.True(splash.IsDisposed)
     End Sub
 End Class
