@@ -29,13 +29,9 @@ Module Model
             Dim q As Integer = line.IndexOf("'"c, 1)
             Dim names() As String = line.Substring(1, q - 1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim fields() As String = line.Substring(q + 1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
-            If names.Length = 1 Then
-                values(names(0)) = Join(fields, " ")
-            Else
-                For i As Integer = 0 To Math.Min(names.Length, fields.Length) - 1
-                    values(names(i)) = fields(i)
-                Next
-            End If
+            For i As Integer = 0 To Math.Min(names.Length, fields.Length) - 1
+                values(names(i)) = fields(i)
+            Next
         Next
 
         Dim elapsed_d As Double = CDbl(values("TLAPS"))
