@@ -8,9 +8,8 @@ Public Class CalculateTests
 
         Assert.Equal("", Calculate(form))
 
-        Dim results() As String = File.ReadAllLines(LocalData & "O")
-        Assert.Equal(Trim(Split(results(0), ",")(2)), Trim(form.txtResults_Intake.Text))
-        Assert.Equal(Trim(Split(results(2), ",")(2)), Trim(form.txtResults_CED_Lifetime.Text))
+        Assert.Equal(ModelResults(2)(0), Trim(form.txtResults_Intake.Text))
+        Assert.Equal(ModelResults(2)(2), Trim(form.txtResults_CED_Lifetime.Text))
         Assert.Equal("μCi", form.lblResults_Intake_Units.Text)
         Assert.Equal("rem", form.lblResults_CED_Lifetime_Units.Text)
         Assert.True(form.cmdPrint.Enabled)
@@ -92,9 +91,7 @@ Public Class CalculateRulesTests
         With form
             .rbDistanceOther.Checked = True
             .txtDistanceOther.Text = "20"
-            Click(.txtDistanceOther)
-            .cbDistanceOther_Units.Text = "cm"
-            .cbDistanceOther_Units.Text = "inches"
+            Raise(.txtDistanceOther, "OnLeave", EventArgs.Empty)
             Assert.Equal("Distance for Other must be at most 12 inches.", Calculate(form))
 
             .cmboInstrument.Text = "Exposure Rate"
@@ -102,12 +99,10 @@ Public Class CalculateRulesTests
             .txtCountAnt.Text = "500"
             .rbDistanceOther.Checked = True
             .txtDistanceOther.Text = "1"
-            .cbDistanceOther_Units.Text = "cm"
-            .cbDistanceOther_Units.Text = "inches"
+            Raise(.txtDistanceOther, "OnLeave", EventArgs.Empty)
             Assert.Equal("Distance for Other must be at least 2 inches.", Calculate(form))
             .txtDistanceOther.Text = "6"
-            .cbDistanceOther_Units.Text = "cm"
-            .cbDistanceOther_Units.Text = "inches"
+            Raise(.txtDistanceOther, "OnLeave", EventArgs.Empty)
             Assert.Equal("", Calculate(form))
             Assert.EndsWith(" 1.524E+01", ModelInput()(1))
         End With

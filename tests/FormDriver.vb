@@ -77,6 +77,11 @@ Friend Module FormDriver
         Return File.ReadAllLines(LocalData & "I")
     End Function
 
+    ''' <summary>The model's three results (intake, dose now, committed dose) in one column: 1 SI, 2 conventional.</summary>
+    Friend Function ModelResults(ByVal column As Integer) As String()
+        Return File.ReadAllLines(LocalData & "O").Select(Function(line) Split(line, ",")(column).Trim()).ToArray()
+    End Function
+
     Friend Function Calculate(ByVal form As Global.ICAT.ICAT) As String
         Return MessageFrom(Sub() form.cmdCalculateResults.PerformClick())
     End Function

@@ -1,21 +1,16 @@
-Imports System.IO
-
 Public Class ResultsTests
     <Fact>
     Public Sub UnitsSwitchBetweenConventionalAndSI()
         Dim form = FirstStart()
         EnterGoodInput(form)
         Assert.Equal("", Calculate(form))
-        Dim results() As String = File.ReadAllLines(LocalData & "O")
         With form
             .rbResultsUnits_SI.Checked = True
-            Assert.Equal({Split(results(0), ",")(1).Trim(), Split(results(1), ",")(1).Trim(), Split(results(2), ",")(1).Trim()},
-                         {.txtResults_Intake.Text.Trim(), .txtResults_CED_Now.Text.Trim(), .txtResults_CED_Lifetime.Text.Trim()})
+            Assert.Equal(ModelResults(1), {.txtResults_Intake.Text.Trim(), .txtResults_CED_Now.Text.Trim(), .txtResults_CED_Lifetime.Text.Trim()})
             Assert.Equal({"MBq", "mSv", "mSv"}, {.lblResults_Intake_Units.Text, .lblResults_CED_Now_Units.Text, .lblResults_CED_Lifetime_Units.Text})
 
             .rbResultsUnits_rem.Checked = True
-            Assert.Equal({Split(results(0), ",")(2).Trim(), Split(results(1), ",")(2).Trim(), Split(results(2), ",")(2).Trim()},
-                         {.txtResults_Intake.Text.Trim(), .txtResults_CED_Now.Text.Trim(), .txtResults_CED_Lifetime.Text.Trim()})
+            Assert.Equal(ModelResults(2), {.txtResults_Intake.Text.Trim(), .txtResults_CED_Now.Text.Trim(), .txtResults_CED_Lifetime.Text.Trim()})
             Assert.Equal({"μCi", "rem", "rem"}, {.lblResults_Intake_Units.Text, .lblResults_CED_Now_Units.Text, .lblResults_CED_Lifetime_Units.Text})
             Assert.False(.lblCumulative.Visible)
         End With
