@@ -64,13 +64,13 @@ Public Class Devices
 
     Public Sub New()
         ' IF numbers run 1 to 4 while list indices run 0 to 3. getIFNum returns the first,
-        ' findIndex the second. allowAlternateEdits is False for all four entries built here.
+        ' findIndex the second. Only Exposure Rate allows Alternate edits.
         Try
             devList.Add(New Device(DEVICE_LUDLUM, 1, True, True, False, False))
             devList.Add(New Device(DEVICE_CAPTUS, 2, True, True, False, False))
             devList.Add(New Device(DEVICE_TPM, 3, True, True, True, False))
             ' Exposure Rate allows no windows, so canUseWindows is False for it.
-            devList.Add(New Device(DEVICE_EXP, 4, False, False, False, False))
+            devList.Add(New Device(DEVICE_EXP, 4, False, False, False, True))
             init()
         Catch ex As Exception
         End Try

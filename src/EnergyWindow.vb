@@ -51,7 +51,7 @@ Public Class EnergyWindow
 
         ' Resets all four slots, including the range, to "not set".
         For indexNuc = 0 To MAX_SET_INDEX
-            nuc = nucs.getNucName(indexNuc)
+            nuc = S_NOT_SET
             LLD_V(indexNuc) = -1    '-1 means it is not set
             HLD_V(indexNuc) = -1    '-1 means it is not set
         Next indexNuc

@@ -314,7 +314,8 @@ Public Class EnergyWindows
 #Region " Load / Save "
 
     ''' <summary>
-    ''' Exceptions from the device are discarded. Read errors inside EW_Read end the application.
+    ''' Exceptions from the device are discarded. EW_Read shows its own read errors and keeps the rows
+    ''' read before them.
     ''' </summary>
     Public Sub loadEnergyWindows(ByVal dev As Device, Optional ByVal loadOriginal As Boolean = False)
 
@@ -373,8 +374,8 @@ Public Class EnergyWindows
                 ' Read in the units
                 currentRow = parser.ReadFields
                 units = currentRow(0)
-                ' CInt throws if the second field of the units line is not numeric. This ends the
-                ' application through the Catch below.
+                ' CInt throws if the second field of the units line is not numeric. The Catch below
+                ' shows the error.
                 decPlaces = CInt(currentRow(1))
 
                 ' Read the headers
@@ -388,9 +389,8 @@ Public Class EnergyWindows
                     ' Read in each nuclide's line and parse it into an array that is easy to work with.
                     ' Note this routine checks for an FieldTextParser format error and exception.
                     currentRow = parser.ReadFields
-                    ' Rows that do not have exactly nine fields are skipped without a message.
-                    ' Later rows then shift to lower indexes, which breaks the index-to-nuclide
-                    ' match.
+                    ' A row that does not have exactly nine fields keeps its place as an empty
+                    ' entry, so later rows keep the index of their nuclide.
                     If currentRow.Length = 9 Then
                         ' Storing nuclide values separately now. 
                         ' Too many variables otherwise to track.
@@ -403,6 +403,9 @@ Public Class EnergyWindows
 
                         ' Repeat for each line in the energy windows file.
                         iEW += 1
+                    Else
+                        ews.Add(New EnergyWindow)
+                        iEW += 1
                     End If
                 End While
 
@@ -410,9 +413,8 @@ Public Class EnergyWindows
 
 
         Catch ex As Exception
-            ' End terminates the whole application on any read error.
+            ' A read error is shown and the program goes on; Restore Original can bring the file back.
             MessageBox.Show(ex.Message)
-            End
 
         End Try
 

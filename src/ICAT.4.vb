@@ -331,7 +331,7 @@ Partial Public Class ICAT
         End If
 
         'Open results file and read results
-        Dim reader As StreamReader
+        Dim reader As StreamReader = Nothing
         Dim inputLine As String
         Dim outputLine() As String = {}
 
@@ -339,8 +339,8 @@ Partial Public Class ICAT
             reader = New StreamReader(txtFileName_Results)
 
             ' Each results line must have at least three comma-separated fields. Field 2 goes to
-            ' index 0 and field 1 to index 1. A short or missing line throws; the message is shown
-            ' and the steps below still run with whatever values are already held.
+            ' index 0 and field 1 to index 1. A short or missing line throws; the message is shown,
+            ' the file is closed, and no results are shown or saved.
             inputLine = reader.ReadLine()             '1st line: intake
             outputLine = Split(inputLine, ",")
             Results_Intake(0) = outputLine(2)
@@ -358,6 +358,8 @@ Partial Public Class ICAT
             reader.Close()
         Catch se As Exception
             MessageBox.Show(se.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            If reader IsNot Nothing Then reader.Close()
+            Exit Sub
         End Try
 
         'If the result is negative then it is replaced with zero.
@@ -387,8 +389,8 @@ Partial Public Class ICAT
         ' We are displaying the results, as a next step we are saving the results.
         '**************************************************************************
         Dim strPath As String
-        ' Report names take the form Last_First_yyMMdd_N.TXT. N is one more than the number of
-        ' files already matching that prefix, so with two matches the new file ends in _3.TXT.
+        ' Report names take the form Last_First_yyMMdd_N.TXT. N starts at one more than the number
+        ' of files already matching that prefix, and goes up past any N already in use.
         strPatientDataFileName = Trim(txtLastName.Text) & "_" & Trim(txtFirstName.Text) & "_" & Now.ToString("yyMMdd") & "_"
 
         'If file exists (ie yymmdd_*) then increment * and use as file name.
@@ -400,6 +402,10 @@ Partial Public Class ICAT
             aryFiles = Directory.GetFiles(path.PatientData(), strPatientDataFileName & "*.TXT")
             intFileCnt = aryFiles.Length + 1
             strPath = path.PatientData() & strPatientDataFileName & intFileCnt.ToString & ".TXT"
+            Do While File.Exists(strPath)
+                intFileCnt += 1
+                strPath = path.PatientData() & strPatientDataFileName & intFileCnt.ToString & ".TXT"
+            Loop
         Catch exp As Exception
             MessageBox.Show(exp.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -489,11 +495,11 @@ Partial Public Class ICAT
             End If
             objStreamWriter.WriteLine(" ")
 
-            printRb(objStreamWriter, "Position:", siCol, New System.Windows.Forms.RadioButton() {rbChest, rbAbdomen, rbThyroid})
+            printRb(objStreamWriter, "Location:", siCol, New System.Windows.Forms.RadioButton() {rbChest, rbAbdomen, rbThyroid})
 
             ' The anterior/posterior choice is left out of the report for the TPM-903B.
             If cmboInstrument.Text <> "TPM-903B" Then
-                printRb(objStreamWriter, "Location:", siCol, New System.Windows.Forms.RadioButton() {rbAnterior, rbPosterior})
+                printRb(objStreamWriter, "Position:", siCol, New System.Windows.Forms.RadioButton() {rbAnterior, rbPosterior})
             End If
 
             printRb(objStreamWriter, "Distance:", siCol, New System.Windows.Forms.RadioButton() {rbDistance1, rbDistance2, rbDistance3, rbDistance4, rbDistanceOther})
@@ -599,7 +605,11 @@ Partial Public Class ICAT
             ' document.
             AddHandler objPrintDocument.PrintPage, AddressOf objPrintDocument_PrintPage
             objPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
-            objPrintDocument.Print()
+            Try
+                objPrintDocument.Print()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
             objStreamToPrint.Close()
             objStreamToPrint = Nothing
         End If

@@ -30,7 +30,7 @@ Partial Public Class ICAT
         Loop
 
         ' HasMorePages decides whether the print engine calls this handler again for another page.
-        If strLineToPrint IsNot Nothing Then
+        If objStreamToPrint.Peek() <> -1 Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -105,8 +105,7 @@ Partial Public Class ICAT
 
         'Paths
         Try
-            ' Exceptions in this block are caught and dropped, so a failing step skips the steps
-            ' after it without any message.
+            ' An exception in this block is shown, and the steps after the failing one are skipped.
             lblPath.Text = path.PatientData()
 
             lblVersion.Text = vers.getVersion
@@ -124,6 +123,7 @@ Partial Public Class ICAT
             EW_Show(False)
             init_Patient()
         Catch excpt As Exception
+            MessageBox.Show(excpt.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
 
@@ -246,8 +246,9 @@ Partial Public Class ICAT
 
 
     Private Sub params_Read()
+        Dim sr As StreamReader = Nothing
         Try
-            Dim sr As StreamReader = New StreamReader(txtFileName_Params)
+            sr = New StreamReader(txtFileName_Params)
 
             'read in from a file
             cmboInstrument.Text = sr.ReadLine
@@ -286,6 +287,7 @@ Partial Public Class ICAT
         Catch exp As Exception
             ' Any failure lands here, from a missing file to a value CBool cannot convert. Every
             ' setting is then replaced by the defaults, including those already read.
+            If sr IsNot Nothing Then sr.Close()
             Err.Clear()
 
             Try

@@ -184,6 +184,9 @@ Public Class CalculateRulesTests
         Dim stem As String = LocalData & "Clients/Doe_Jane_" & Now.ToString("yyMMdd") & "_"
         Assert.True(IO.File.Exists(stem & "1.TXT"))
         Assert.True(IO.File.Exists(stem & "2.TXT"))
+        IO.File.Delete(stem & "1.TXT")
+        Assert.Equal("", Calculate(form))
+        Assert.True(IO.File.Exists(stem & "3.TXT"))
         form.Close()
     End Sub
 End Class

@@ -85,6 +85,37 @@ Public Class EnergyWindowTests
     End Sub
 
     ''' <summary>
+    ''' A damaged local file: a short row keeps its nuclide's place, and a missing file is reported and
+    ''' can be restored from the shipped one.
+    ''' </summary>
+    <Fact>
+    Public Sub DamagedWindowsFileIsReportedAndCanBeRestored()
+        FirstStart().Close()
+        Dim ludlum As String = LocalData & "EWs/Ludlum 44-2.DAT"
+        File.WriteAllText(ludlum, File.ReadAllText(ludlum).Replace("""Sr-90"", 0, 20, 0.5, 5, 0.5, 5, 0, 0", """Sr-90"", 0, 20"))
+        Dim form = OpenTab(Start())
+        With form
+            Assert.Equal({"3", "5.9"}, {.txtEW_Min_Nuc_3.Text, .txtEW_Min_Nuc_4.Text})
+
+            File.Delete(LocalData & "EWs/Captus 3000.DAT")
+            Assert.Contains("Captus 3000.DAT", MessageFrom(Sub() .cmboInstrument.Text = "Captus 3000"))
+            .cmdEW_Default.PerformClick()
+            Assert.Equal("600", .txtEW_Min_Nuc_4.Text)
+            Assert.True(File.Exists(LocalData & "EWs/Captus 3000.DAT"))
+        End With
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OnlyExposureRateAllowsAlternateEdits()
+        Dim devs As New Global.ICAT.Devices()
+        devs.setCurrent(Global.ICAT.Devices.DEVICE_TPM)
+        Assert.False(devs.canEditAlternateSet())
+        devs.setCurrent(Global.ICAT.Devices.DEVICE_EXP)
+        Assert.True(devs.canEditAlternateSet())
+    End Sub
+
+    ''' <summary>
     ''' Typed windows are kept when the tab is left, and the chosen set is the one the model gets.
     ''' </summary>
     <Fact>
