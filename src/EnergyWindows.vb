@@ -389,24 +389,22 @@ Public Class EnergyWindows
                     ' Read in each nuclide's line and parse it into an array that is easy to work with.
                     ' Note this routine checks for an FieldTextParser format error and exception.
                     currentRow = parser.ReadFields
+
+                    ' Add an energy window.
+                    ews.Add(New EnergyWindow)
+
                     ' A row that does not have exactly nine fields keeps its place as an empty
                     ' entry, so later rows keep the index of their nuclide.
                     If currentRow.Length = 9 Then
                         ' Storing nuclide values separately now. 
                         ' Too many variables otherwise to track.
 
-                        ' Add an energy window.
-                        ews.Add(New EnergyWindow)
-
                         ' Load in the line as a new entry in the energy window.
                         ews(iEW).newEntry(currentRow)
-
-                        ' Repeat for each line in the energy windows file.
-                        iEW += 1
-                    Else
-                        ews.Add(New EnergyWindow)
-                        iEW += 1
                     End If
+
+                    ' Repeat for each line in the energy windows file.
+                    iEW += 1
                 End While
 
             End Using

@@ -400,12 +400,11 @@ Partial Public Class ICAT
             ' If the patient data folder can't be listed, the results stay on screen but no report
             ' is saved and Print stays disabled.
             aryFiles = Directory.GetFiles(path.PatientData(), strPatientDataFileName & "*.TXT")
-            intFileCnt = aryFiles.Length + 1
-            strPath = path.PatientData() & strPatientDataFileName & intFileCnt.ToString & ".TXT"
-            Do While File.Exists(strPath)
+            intFileCnt = aryFiles.Length
+            Do
                 intFileCnt += 1
                 strPath = path.PatientData() & strPatientDataFileName & intFileCnt.ToString & ".TXT"
-            Loop
+            Loop While File.Exists(strPath)
         Catch exp As Exception
             MessageBox.Show(exp.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
