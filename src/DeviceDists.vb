@@ -173,7 +173,7 @@ Public Class DeviceDists
             Case Distances.UNITS_FT
                 valInt = v_cm * Distances.CM_TO_FT
             Case Else
-                valInt = -31999
+                valInt = Distances.DIST_NOT_SET
         End Select
 
         ' Singular names are used only when the converted value equals exactly 1. The cm label

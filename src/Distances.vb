@@ -27,7 +27,7 @@ Public Class Distances
         Private distText As String
         Private unitsText As String
         Public Sub init()
-            distV = -31999
+            distV = DIST_NOT_SET
             distText = ""
             unitsText = ""
         End Sub

@@ -206,11 +206,11 @@ Public Class EnergyWindow
         HLD_V(RANGE) = CDbl("0" & sRow(2))
 
         ' Set each of the sets primary, custom, alternate
-        setV(1, sRow(3), sRow(4))
+        setV(PRIMARY, sRow(3), sRow(4))
         ' The return value is ignored here. A pair that setV rejects leaves that set unchanged,
         ' which is 0 for a freshly created entry.
-        setV(2, sRow(5), sRow(6))
-        setV(3, sRow(7), sRow(8))
+        setV(CUSTOM, sRow(5), sRow(6))
+        setV(ALTERNATE, sRow(7), sRow(8))
 
     End Sub
 
@@ -253,11 +253,11 @@ Public Class EnergyWindow
     Friend Shared Function getSetName(ByVal useSet As Long) As String
 
         Select Case useSet
-            Case 1
+            Case PRIMARY
                 getSetName = S_PRIMARY
-            Case 2
+            Case CUSTOM
                 getSetName = S_CUSTOM
-            Case 3
+            Case ALTERNATE
                 getSetName = S_ALTERNATE
             Case Else
                 getSetName = S_NOT_SET

@@ -278,8 +278,8 @@ Partial Public Class ICAT
 
             'Window(s)
             strInputs = "'WINDOW'"
-            strInputs = strInputs & " " & ews.LLD_V(-1, -1)
-            strInputs = strInputs & " " & ews.HLD_V(-1, -1)
+            strInputs = strInputs & " " & ews.LLD_V(EnergyWindow.I_NOT_SET, EnergyWindow.I_NOT_SET)
+            strInputs = strInputs & " " & ews.HLD_V(EnergyWindow.I_NOT_SET, EnergyWindow.I_NOT_SET)
             objStreamWriter.WriteLine(strInputs)   ' Writes a line of text.
 
             'Close the writer.
@@ -311,7 +311,7 @@ Partial Public Class ICAT
             ' The model gets at most 3 seconds (3000 ms) to finish and is killed if still running.
             ' A killed run normally leaves no results file, which the check below reports as no
             ' output.
-            m_ProcessToken.WaitForExit(3000)
+            m_ProcessToken.WaitForExit(MODEL_TMO * 1000)
 
             If Not m_ProcessToken.HasExited Then
                 m_ProcessToken.Kill()

@@ -273,25 +273,25 @@ Partial Public Class ICAT
     ''' derives from the box names. Each row is keyed by the nuclide text shown in that row.
     ''' </summary>
     Private Sub useChangedEWs()
-        ews.setV(txtEW_Nuc_1.Text, 1, txtEW_Min_Nuc_1.Text, txtEW_Max_Nuc_1.Text)
-        ews.setV(txtEW_Nuc_1.Text, 2, txtEW_Min_C_Nuc_1.Text, txtEW_Max_C_Nuc_1.Text)
-        ews.setV(txtEW_Nuc_1.Text, 3, txtEW_Min_A_Nuc_1.Text, txtEW_Max_A_Nuc_1.Text)
+        ews.setV(txtEW_Nuc_1.Text, EnergyWindow.PRIMARY, txtEW_Min_Nuc_1.Text, txtEW_Max_Nuc_1.Text)
+        ews.setV(txtEW_Nuc_1.Text, EnergyWindow.CUSTOM, txtEW_Min_C_Nuc_1.Text, txtEW_Max_C_Nuc_1.Text)
+        ews.setV(txtEW_Nuc_1.Text, EnergyWindow.ALTERNATE, txtEW_Min_A_Nuc_1.Text, txtEW_Max_A_Nuc_1.Text)
 
-        ews.setV(txtEW_Nuc_2.Text, 1, txtEW_Min_Nuc_2.Text, txtEW_Max_Nuc_2.Text)
-        ews.setV(txtEW_Nuc_2.Text, 2, txtEW_Min_C_Nuc_2.Text, txtEW_Max_C_Nuc_2.Text)
-        ews.setV(txtEW_Nuc_2.Text, 3, txtEW_Min_A_Nuc_2.Text, txtEW_Max_A_Nuc_2.Text)
+        ews.setV(txtEW_Nuc_2.Text, EnergyWindow.PRIMARY, txtEW_Min_Nuc_2.Text, txtEW_Max_Nuc_2.Text)
+        ews.setV(txtEW_Nuc_2.Text, EnergyWindow.CUSTOM, txtEW_Min_C_Nuc_2.Text, txtEW_Max_C_Nuc_2.Text)
+        ews.setV(txtEW_Nuc_2.Text, EnergyWindow.ALTERNATE, txtEW_Min_A_Nuc_2.Text, txtEW_Max_A_Nuc_2.Text)
 
-        ews.setV(txtEW_Nuc_3.Text, 1, txtEW_Min_Nuc_3.Text, txtEW_Max_Nuc_3.Text)
-        ews.setV(txtEW_Nuc_3.Text, 2, txtEW_Min_C_Nuc_3.Text, txtEW_Max_C_Nuc_3.Text)
-        ews.setV(txtEW_Nuc_3.Text, 3, txtEW_Min_A_Nuc_3.Text, txtEW_Max_A_Nuc_3.Text)
+        ews.setV(txtEW_Nuc_3.Text, EnergyWindow.PRIMARY, txtEW_Min_Nuc_3.Text, txtEW_Max_Nuc_3.Text)
+        ews.setV(txtEW_Nuc_3.Text, EnergyWindow.CUSTOM, txtEW_Min_C_Nuc_3.Text, txtEW_Max_C_Nuc_3.Text)
+        ews.setV(txtEW_Nuc_3.Text, EnergyWindow.ALTERNATE, txtEW_Min_A_Nuc_3.Text, txtEW_Max_A_Nuc_3.Text)
 
-        ews.setV(txtEW_Nuc_4.Text, 1, txtEW_Min_Nuc_4.Text, txtEW_Max_Nuc_4.Text)
-        ews.setV(txtEW_Nuc_4.Text, 2, txtEW_Min_C_Nuc_4.Text, txtEW_Max_C_Nuc_4.Text)
-        ews.setV(txtEW_Nuc_4.Text, 3, txtEW_Min_A_Nuc_4.Text, txtEW_Max_A_Nuc_4.Text)
+        ews.setV(txtEW_Nuc_4.Text, EnergyWindow.PRIMARY, txtEW_Min_Nuc_4.Text, txtEW_Max_Nuc_4.Text)
+        ews.setV(txtEW_Nuc_4.Text, EnergyWindow.CUSTOM, txtEW_Min_C_Nuc_4.Text, txtEW_Max_C_Nuc_4.Text)
+        ews.setV(txtEW_Nuc_4.Text, EnergyWindow.ALTERNATE, txtEW_Min_A_Nuc_4.Text, txtEW_Max_A_Nuc_4.Text)
 
-        ews.setV(txtEW_Nuc_5.Text, 1, txtEW_Min_Nuc_5.Text, txtEW_Max_Nuc_5.Text)
-        ews.setV(txtEW_Nuc_5.Text, 2, txtEW_Min_C_Nuc_5.Text, txtEW_Max_C_Nuc_5.Text)
-        ews.setV(txtEW_Nuc_5.Text, 3, txtEW_Min_A_Nuc_5.Text, txtEW_Max_A_Nuc_5.Text)
+        ews.setV(txtEW_Nuc_5.Text, EnergyWindow.PRIMARY, txtEW_Min_Nuc_5.Text, txtEW_Max_Nuc_5.Text)
+        ews.setV(txtEW_Nuc_5.Text, EnergyWindow.CUSTOM, txtEW_Min_C_Nuc_5.Text, txtEW_Max_C_Nuc_5.Text)
+        ews.setV(txtEW_Nuc_5.Text, EnergyWindow.ALTERNATE, txtEW_Min_A_Nuc_5.Text, txtEW_Max_A_Nuc_5.Text)
 
     End Sub
 
@@ -313,9 +313,9 @@ Partial Public Class ICAT
         Select Case True ' use predicates
             ' Names such as txtEW_Min_A_Nuc_1 carry the set letter between underscores. Names
             ' with neither letter are primary boxes.
-            Case t.Name Like "*_A_*" : EW = 3
-            Case t.Name Like "*_C_*" : EW = 2
-            Case Else : EW = 1
+            Case t.Name Like "*_A_*" : EW = EnergyWindow.ALTERNATE
+            Case t.Name Like "*_C_*" : EW = EnergyWindow.CUSTOM
+            Case Else : EW = EnergyWindow.PRIMARY
         End Select
 
         message = ews.validateV(nuc, EW, t.Text)

@@ -406,7 +406,7 @@ Partial Public Class ICAT
 
             Case "Ludlum 44-2"
                 lblDistanceToDetector.Text = "Distance to front of detector"
-                devDists.init(-31999, 0.0, 1.0, -31999, -31999)
+                devDists.init(D_NOT_SET, D_ZERO_FEET, D_ONE_FOOT, D_NOT_SET, D_NOT_SET)
                 If selectedNuc() = "I-131" Then rbThyroid.Enabled = True
 
                 'Ludlum 44-2 has face mounted detector
@@ -422,7 +422,7 @@ Partial Public Class ICAT
 
             Case "Captus 3000"
                 lblDistanceToDetector.Text = "Distance to front of collimator"
-                devDists.init(-31999, 0.0, 1.0, -31999, -31999)
+                devDists.init(D_NOT_SET, D_ZERO_FEET, D_ONE_FOOT, D_NOT_SET, D_NOT_SET)
                 If selectedNuc() = "I-131" Then rbThyroid.Enabled = True
 
                 If rbThyroid.Checked = True Then
@@ -434,7 +434,7 @@ Partial Public Class ICAT
                         ' For ages over 17 the distance list is rebuilt, which replaces the slot 1
                         ' value set just above. Other is disabled, so only the first distance can
                         ' be chosen.
-                        devDists.init(-31999, 0, -31999, -31999, -31999)
+                        devDists.init(D_NOT_SET, D_ZERO_FEET, D_NOT_SET, D_NOT_SET, D_NOT_SET)
                         rbDistanceOther.Enabled = False
                         rbDistance1.Checked = True
                     End If
@@ -443,14 +443,14 @@ Partial Public Class ICAT
 
             Case "Exposure Rate"
                 lblDistanceToDetector.Text = "Distance to center of detector"
-                devDists.init(-31999, 0.16666667F, 1.0, 2.0, 3.0)
+                devDists.init(D_NOT_SET, D_TWO_INCHES, D_ONE_FOOT, D_TWO_FEET, D_THREE_FEET)
                 If selectedNuc() = "I-131" Then rbThyroid.Enabled = True
 
                 If rbThyroid.Checked = True Then
                     rbAnterior.Checked = True
                     gbPosition.Enabled = False
                     rbPosterior.Enabled = False
-                    devDists.init(-31999, 0.16666667F, 1.0, -31999, -31999)
+                    devDists.init(D_NOT_SET, D_TWO_INCHES, D_ONE_FOOT, D_NOT_SET, D_NOT_SET)
                 End If
 
         End Select
@@ -476,7 +476,7 @@ Partial Public Class ICAT
             ' With Other chosen but no unit, slot 0 is cleared and the first unit in the list is
             ' preselected.
             If cbDistanceOther_Units.Text = "" Then
-                devDists.set1(0, -31999, "")
+                devDists.set1(0, D_NOT_SET, "")
                 cbDistanceOther_Units.Text = cbDistanceOther_Units.Items(0)
             End If
 
@@ -485,7 +485,7 @@ Partial Public Class ICAT
         Else
             ' Leaving Other clears its slot and text, so an earlier typed distance cannot be used
             ' later.
-            devDists.set1(0, -31999, "")
+            devDists.set1(0, D_NOT_SET, "")
             txtDistanceOther.Text = ""
             cbDistanceOther_Units.SelectedIndex = -1
         End If
@@ -597,7 +597,7 @@ Partial Public Class ICAT
         End If
 
         ' 0.0328084 feet per centimetre, e.g. 30 cm gives about 0.98 ft.
-        getMinDistance_ft = m * 0.0328084F
+        getMinDistance_ft = m * Distances.CM_TO_FT
     End Function
 
 
@@ -676,25 +676,25 @@ Partial Public Class ICAT
 
         ' Sets 1, 2 and 3 fill the P, C and A columns. The nuclide name box is shared by all three
         ' calls of a row.
-        Call EW_ShowLine(1, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_Nuc_1, txtEW_Max_Nuc_1, nucRbVisible(0))
-        Call EW_ShowLine(2, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_C_Nuc_1, txtEW_Max_C_Nuc_1, nucRbVisible(0))
-        Call EW_ShowLine(3, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_A_Nuc_1, txtEW_Max_A_Nuc_1, nucRbVisible(0))
+        Call EW_ShowLine(EnergyWindow.PRIMARY, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_Nuc_1, txtEW_Max_Nuc_1, nucRbVisible(0))
+        Call EW_ShowLine(EnergyWindow.CUSTOM, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_C_Nuc_1, txtEW_Max_C_Nuc_1, nucRbVisible(0))
+        Call EW_ShowLine(EnergyWindow.ALTERNATE, ews.nucName(0), txtEW_Nuc_1, txtEW_Min_A_Nuc_1, txtEW_Max_A_Nuc_1, nucRbVisible(0))
 
-        Call EW_ShowLine(1, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_Nuc_2, txtEW_Max_Nuc_2, nucRbVisible(1))
-        Call EW_ShowLine(2, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_C_Nuc_2, txtEW_Max_C_Nuc_2, nucRbVisible(1))
-        Call EW_ShowLine(3, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_A_Nuc_2, txtEW_Max_A_Nuc_2, nucRbVisible(1))
+        Call EW_ShowLine(EnergyWindow.PRIMARY, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_Nuc_2, txtEW_Max_Nuc_2, nucRbVisible(1))
+        Call EW_ShowLine(EnergyWindow.CUSTOM, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_C_Nuc_2, txtEW_Max_C_Nuc_2, nucRbVisible(1))
+        Call EW_ShowLine(EnergyWindow.ALTERNATE, ews.nucName(1), txtEW_Nuc_2, txtEW_Min_A_Nuc_2, txtEW_Max_A_Nuc_2, nucRbVisible(1))
 
-        Call EW_ShowLine(1, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_Nuc_3, txtEW_Max_Nuc_3, nucRbVisible(2))
-        Call EW_ShowLine(2, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_C_Nuc_3, txtEW_Max_C_Nuc_3, nucRbVisible(2))
-        Call EW_ShowLine(3, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_A_Nuc_3, txtEW_Max_A_Nuc_3, nucRbVisible(2))
+        Call EW_ShowLine(EnergyWindow.PRIMARY, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_Nuc_3, txtEW_Max_Nuc_3, nucRbVisible(2))
+        Call EW_ShowLine(EnergyWindow.CUSTOM, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_C_Nuc_3, txtEW_Max_C_Nuc_3, nucRbVisible(2))
+        Call EW_ShowLine(EnergyWindow.ALTERNATE, ews.nucName(2), txtEW_Nuc_3, txtEW_Min_A_Nuc_3, txtEW_Max_A_Nuc_3, nucRbVisible(2))
 
-        Call EW_ShowLine(1, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_Nuc_4, txtEW_Max_Nuc_4, nucRbVisible(3))
-        Call EW_ShowLine(2, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_C_Nuc_4, txtEW_Max_C_Nuc_4, nucRbVisible(3))
-        Call EW_ShowLine(3, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_A_Nuc_4, txtEW_Max_A_Nuc_4, nucRbVisible(3))
+        Call EW_ShowLine(EnergyWindow.PRIMARY, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_Nuc_4, txtEW_Max_Nuc_4, nucRbVisible(3))
+        Call EW_ShowLine(EnergyWindow.CUSTOM, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_C_Nuc_4, txtEW_Max_C_Nuc_4, nucRbVisible(3))
+        Call EW_ShowLine(EnergyWindow.ALTERNATE, ews.nucName(3), txtEW_Nuc_4, txtEW_Min_A_Nuc_4, txtEW_Max_A_Nuc_4, nucRbVisible(3))
 
-        Call EW_ShowLine(1, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_Nuc_5, txtEW_Max_Nuc_5, nucRbVisible(4))
-        Call EW_ShowLine(2, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_C_Nuc_5, txtEW_Max_C_Nuc_5, nucRbVisible(4))
-        Call EW_ShowLine(3, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_A_Nuc_5, txtEW_Max_A_Nuc_5, nucRbVisible(4))
+        Call EW_ShowLine(EnergyWindow.PRIMARY, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_Nuc_5, txtEW_Max_Nuc_5, nucRbVisible(4))
+        Call EW_ShowLine(EnergyWindow.CUSTOM, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_C_Nuc_5, txtEW_Max_C_Nuc_5, nucRbVisible(4))
+        Call EW_ShowLine(EnergyWindow.ALTERNATE, ews.nucName(4), txtEW_Nuc_5, txtEW_Min_A_Nuc_5, txtEW_Max_A_Nuc_5, nucRbVisible(4))
 
         enableEWs(False)
     End Sub
