@@ -47,14 +47,14 @@ Public Class EnergyWindow
 
         ' Initialize for all nuclides.
 
-        Dim indexNuc As Long
+        Dim iSet As Long
 
         ' Resets all four slots, including the range, to "not set".
-        For indexNuc = 0 To MAX_SET_INDEX
+        For iSet = 0 To MAX_SET_INDEX
             nuc = S_NOT_SET
-            LLD_V(indexNuc) = -1    '-1 means it is not set
-            HLD_V(indexNuc) = -1    '-1 means it is not set
-        Next indexNuc
+            LLD_V(iSet) = -1    '-1 means it is not set
+            HLD_V(iSet) = -1    '-1 means it is not set
+        Next iSet
 
     End Sub
 

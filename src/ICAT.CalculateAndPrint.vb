@@ -22,9 +22,8 @@ Partial Public Class ICAT
 
         'NOTE:  Elapsed time refers to the time from measurement of the counts to when the intake occurred.
         'NOTE:  Measured counts refers to the counts measured with the instrument less the background.
-        Dim m_strTime, strPatientDataFileName As String
+        Dim strTime, strPatientDataFileName As String
         Dim lngTimeElapsed_Days As Long, lngTimeElapsed_Min As Long
-        Dim parmInputs(20) As String
         Dim siCol As Integer = 40
 
         ' These run before any check, so they take effect even when a check below stops the click.
@@ -247,18 +246,18 @@ Partial Public Class ICAT
             strInputs = "'Date and time of intake [mm dd yy hh mn [A or P]]'"
             ' Converts to the 12-hour form the model reads. For example, 00:05 becomes "12 5 A",
             ' 12:30 becomes "12 30 P" and 14:07 becomes "2 7 P". Minutes are not zero-padded.
-            Dim m_TimeIntake As DateTime = CDate(dtExposureDate.Text & " " & dtExposureTime.Text)
-            Select Case m_TimeIntake.Hour
+            Dim timeIntake As DateTime = CDate(dtExposureDate.Text & " " & dtExposureTime.Text)
+            Select Case timeIntake.Hour
                 Case 0
-                    m_strTime = "12" & " " & CStr(m_TimeIntake.Minute) & " A"
+                    strTime = "12" & " " & CStr(timeIntake.Minute) & " A"
                 Case Is < 12
-                    m_strTime = CStr(m_TimeIntake.Hour) & " " & CStr(m_TimeIntake.Minute) & " A"
+                    strTime = CStr(timeIntake.Hour) & " " & CStr(timeIntake.Minute) & " A"
                 Case 12
-                    m_strTime = CStr(m_TimeIntake.Hour) & " " & CStr(m_TimeIntake.Minute) & " P"
+                    strTime = CStr(timeIntake.Hour) & " " & CStr(timeIntake.Minute) & " P"
                 Case Else
-                    m_strTime = CStr(m_TimeIntake.Hour - 12) & " " & CStr(m_TimeIntake.Minute) & " P"
+                    strTime = CStr(timeIntake.Hour - 12) & " " & CStr(timeIntake.Minute) & " P"
             End Select
-            strInputs = strInputs & " " & CStr(m_TimeIntake.Month) & " " & CStr(m_TimeIntake.Day) & " " & CStr(m_TimeIntake.Year) & " " & m_strTime
+            strInputs = strInputs & " " & CStr(timeIntake.Month) & " " & CStr(timeIntake.Day) & " " & CStr(timeIntake.Year) & " " & strTime
 
             objStreamWriter.WriteLine(strInputs)   ' Writes a line of text.
 
@@ -298,23 +297,23 @@ Partial Public Class ICAT
 
         'Execute the appropriate model to calculate the estimated intake.
         Try
-            Dim m_iCalc As New ProcessStartInfo
-            Dim m_ProcessToken As Process
+            Dim modelStart As New ProcessStartInfo
+            Dim modelProcess As Process
 
             'Run the calculation in a hidden window.  
-            m_iCalc.FileName = path.CommonData() & txtFileName_Model
-            m_iCalc.Arguments = path.LocalData_Short() & ", " & path.CommonData_Short()   'MUST BE LocalData, CommonData (in this order)
-            m_iCalc.WindowStyle = ProcessWindowStyle.Hidden
+            modelStart.FileName = path.CommonData() & txtFileName_Model
+            modelStart.Arguments = path.LocalData_Short() & ", " & path.CommonData_Short()   'MUST BE LocalData, CommonData (in this order)
+            modelStart.WindowStyle = ProcessWindowStyle.Hidden
 
 
-            m_ProcessToken = System.Diagnostics.Process.Start(m_iCalc)
+            modelProcess = System.Diagnostics.Process.Start(modelStart)
             ' The model gets at most 3 seconds (3000 ms) to finish and is killed if still running.
             ' A killed run normally leaves no results file, which the check below reports as no
             ' output.
-            m_ProcessToken.WaitForExit(MODEL_TMO * 1000)
+            modelProcess.WaitForExit(MODEL_TMO * 1000)
 
-            If Not m_ProcessToken.HasExited Then
-                m_ProcessToken.Kill()
+            If Not modelProcess.HasExited Then
+                modelProcess.Kill()
             End If
 
         Catch

@@ -512,14 +512,14 @@ Partial Public Class ICAT
     Private Sub cboAge_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAge.SelectedIndexChanged
         ' A value of 0 disables both groups. Above 15 enables sex only, exactly 15 enables
         ' neither, and below 15 requires weight.
-        Dim adult As Double = ages.getAge(Me.cboAge)
-        If adult = 0 Then
+        Dim age As Double = ages.getAge(Me.cboAge)
+        If age = 0 Then
             gbSex.Enabled = False
             gbWeight.Enabled = False
-        ElseIf adult > 15 Then
+        ElseIf age > 15 Then
             gbSex.Enabled = True
             gbWeight.Enabled = False
-        ElseIf adult = 15 Then
+        ElseIf age = 15 Then
             gbSex.Enabled = False
             gbWeight.Enabled = False
         Else

@@ -9,22 +9,22 @@ Partial Public Class ICAT
         Dim intLinesPrinted As Integer
         ' As Single applies to every name in this Dim, so lines per page keeps its fraction. For
         ' example, a margin height of 1000 with a font height of 16 gives 62.5.
-        Dim intLinesPerPage, sngLeftMargin, sngTopMargin, sngLinePos As Single
+        Dim sngLinesPerPage, sngLeftMargin, sngTopMargin, sngLinePos As Single
         Dim strLineToPrint As String
 
         intLinesPrinted = 0
         sngLeftMargin = e.MarginBounds.Left
         sngTopMargin = e.MarginBounds.Top
-        intLinesPerPage = e.MarginBounds.Height / objPrintFont.GetHeight(e.Graphics)
+        sngLinesPerPage = e.MarginBounds.Height / objPrintFont.GetHeight(e.Graphics)
 
         strLineToPrint = objStreamToPrint.ReadLine()
         ' Once the page is full no further line is read, so the next line stays in the stream for
         ' the following page.
-        Do While (intLinesPrinted < intLinesPerPage And (Not strLineToPrint Is Nothing))
+        Do While (intLinesPrinted < sngLinesPerPage And (Not strLineToPrint Is Nothing))
             sngLinePos = sngTopMargin + (intLinesPrinted * objPrintFont.GetHeight(e.Graphics))
             e.Graphics.DrawString(strLineToPrint, objPrintFont, Brushes.Black, sngLeftMargin, sngLinePos, New StringFormat())
             intLinesPrinted = intLinesPrinted + 1
-            If intLinesPrinted < intLinesPerPage Then
+            If intLinesPrinted < sngLinesPerPage Then
                 strLineToPrint = objStreamToPrint.ReadLine()
             End If
         Loop
@@ -574,22 +574,22 @@ Partial Public Class ICAT
 
     Private Function getMinDistance_ft(ByVal instr As String) As Single
         Dim m As Single
-        Dim h, w As Double
+        Dim age, w As Double
 
         m = 0
 
         ' Only these two instruments have a minimum distance, and for any other the result is 0.
-        ' Weight is preferred, then age (h holds the age), else 0.
+        ' Weight is preferred, then age, else 0.
         If instr = "Ludlum 44-2" Or instr = "Captus 3000" Then
             w = weights.getWeight_Kgs()
-            h = ages.getAge(cboAge)
+            age = ages.getAge(cboAge)
 
             'Use weight if available, else age if available, else zero
             If w > 0 Then
                 m = phan.getMinDistance_wgt_cm(instr, w)
             Else
-                If h > 0 Then
-                    m = phan.getMinDistance_age_cm(instr, h)
+                If age > 0 Then
+                    m = phan.getMinDistance_age_cm(instr, age)
                 Else
                     m = 0
                 End If
@@ -705,7 +705,7 @@ Partial Public Class ICAT
                             ByVal txtEW_Nuc As System.Windows.Forms.TextBox, _
                             ByVal txtEW_Min As System.Windows.Forms.TextBox, _
                             ByVal txtEW_Max As System.Windows.Forms.TextBox, _
-                            ByVal nucIsVisisble As Boolean)
+                            ByVal nucIsVisible As Boolean)
 
         Dim indx As Long
         Dim setHasValues As Boolean
@@ -720,9 +720,9 @@ Partial Public Class ICAT
         ' stays hidden.
         setHasValues = ews.LLD_V(iSet, indx) > 0 Or ews.HLD_V(iSet, indx) > 0
 
-        txtEW_Nuc.Visible = nucIsVisisble
-        txtEW_Min.Visible = nucIsVisisble And setHasValues
-        txtEW_Max.Visible = nucIsVisisble And setHasValues
+        txtEW_Nuc.Visible = nucIsVisible
+        txtEW_Min.Visible = nucIsVisible And setHasValues
+        txtEW_Max.Visible = nucIsVisible And setHasValues
 
         txtEW_Min.Enabled = False
         txtEW_Max.Enabled = False
