@@ -387,7 +387,7 @@ Public Class EnergyWindows
                 While Not parser.EndOfData
 
                     ' Read in each nuclide's line and parse it into an array that is easy to work with.
-                    ' Note this routine checks for an FieldTextParser format error and exception.
+                    ' Note this routine checks for a TextFieldParser format error and exception.
                     currentRow = parser.ReadFields
 
                     ' Add an energy window.
